@@ -1,0 +1,4 @@
+Partial Class PluginBuilder
+    Inherits System.Windows.Forms.Form
+
+End Class
