@@ -23,6 +23,7 @@ Public MustInherit Class FormTest
     Protected ReadOnly Messages As New List(Of String)
     Private ReadOnly Replies As New Queue(Of Action(Of Form))
     Private Answered As Form
+    Private Waited As Integer
 
     Protected Sub New()
         If Directory.Exists(Drive) And Not File.Exists(Marker) Then Throw New InvalidOperationException(Drive & " belongs to someone else")
@@ -86,9 +87,15 @@ Public MustInherit Class FormTest
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
-        Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal And f.Visible And f IsNot Answered)
-        If dialog Is Nothing Then Return
+        If Answered IsNot Nothing AndAlso Answered.Visible Then
+            Waited += 1
+            If Waited = 250 Then Answered.Close()
+            Return
+        End If
+        Waited = 0
+        Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Visible And TypeOf f IsNot PluginBuilder)
         Answered = dialog
+        If dialog Is Nothing Then Return
         Dim text = dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If text IsNot Nothing Then Messages.Add(CStr(text.GetValue(dialog)))
         If Replies.Count = 0 Then dialog.Close() Else Replies.Dequeue()(dialog)
@@ -102,7 +109,7 @@ Public MustInherit Class FormTest
     ''' <summary>Types into InputBox's text box, or the file dialog's file name box, then accepts.</summary>
     Protected Shared Function Type(value As String) As Action(Of Form)
         Return Sub(dialog)
-                   Dim box = Controls(dialog).First(Function(c) TypeOf c Is TextBox Or TypeOf c Is ComboBox)
+                   Dim box = dialog.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
                    box.Text = value.Replace("/", Path.DirectorySeparatorChar)
                    Controls(dialog).OfType(Of Button).First(Function(b) b.Text = "OK" Or b.Text = "Open").PerformClick()
                End Sub
