@@ -198,6 +198,26 @@ Partial Public Class PluginBuilder
         End If
     End Sub
 
+    ''' <summary>
+    ''' Replaces the focused MapsList row with one built from MapsFileBox and MapsPathBox, as
+    ''' InstallFileUpdateButton does for InstallList. An empty URL box stores the "<NoURL>" marker.
+    ''' </summary>
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If MapsFileBox.Text <> "" Then
+            Dim lvwtext As ListViewItem = New ListViewItem(MapsFileBox.Text)
+            Dim lv As ListView = MapsList
+            lv.FocusedItem.Remove()
+            If MapsPathBox.Text <> "" Then
+                lvwtext.SubItems.Add(MapsPathBox.Text)
+            Else
+                lvwtext.SubItems.Add("<NoURL>")
+            End If
+            'Add a ListView Item
+            lv.Items.AddRange(New ListViewItem() {lvwtext})
+            MapsPathBox.Enabled = False
+        End If
+    End Sub
+
 
     ''' <summary>
     ''' Adds a mod entry by typed name rather than by file pick. It asks for the name, then for an
@@ -304,6 +324,40 @@ Partial Public Class PluginBuilder
 
     End Sub
 
+    ''' <summary>
+    ''' Loads the focused row into the mods edit boxes and enables Button11 and ModsPathBox, as
+    ''' MapsList_MouseClick does for the maps.
+    ''' </summary>
+    Private Sub ModsList_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ModsList.MouseClick
+        Dim lv As ListView = ModsList
+        Dim lvS As ListViewItem
+        lvS = lv.FocusedItem
+        ModsFileBox.Text = lvS.SubItems(0).Text
+        ModsPathBox.Text = lvS.SubItems(1).Text
+        Button11.Enabled = True
+        ModsPathBox.Enabled = True
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the focused ModsList row with one built from ModsFileBox and ModsPathBox, as Button1
+    ''' does for MapsList.
+    ''' </summary>
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        If ModsFileBox.Text <> "" Then
+            Dim lvwtext As ListViewItem = New ListViewItem(ModsFileBox.Text)
+            Dim lv As ListView = ModsList
+            lv.FocusedItem.Remove()
+            If ModsPathBox.Text <> "" Then
+                lvwtext.SubItems.Add(ModsPathBox.Text)
+            Else
+                lvwtext.SubItems.Add("<NoURL>")
+            End If
+            'Add a ListView Item
+            lv.Items.AddRange(New ListViewItem() {lvwtext})
+            ModsPathBox.Enabled = False
+        End If
+    End Sub
+
 
     ''' <summary>
     ''' Builds the package. It recreates the project's Plugin folder, writes MOD.INI section by
@@ -311,7 +365,7 @@ Partial Public Class PluginBuilder
     ''' and copies install files in from the game folder. Afterwards it optionally archives, exports
     ''' or opens the result.
     ''' </summary>
-    Private Sub BuildProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildProjectButton.Click
+    Private Sub BuildProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildProjectButton.Click, BuildButton.Click
 
         Dim CPT_Replace_File, CPT_Search_Dir As String
         'Create Mod.ini File in Plugin Folder
@@ -578,6 +632,39 @@ Partial Public Class PluginBuilder
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' The export folder can be typed or picked only while "Export Files to:" is ticked. A build that
+    ''' archives ends before its export, so ticking it unticks "Create Plugin (ZIP)".
+    ''' </summary>
+    Private Sub ExportFilesCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportFilesCheckBox.Click
+        ExportPathBox.Enabled = ExportFilesCheckBox.Checked
+        OtherFolderButton.Enabled = ExportFilesCheckBox.Checked
+        If ExportFilesCheckBox.Checked = True Then
+            CreatePluginCheckBox.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Ticking "Create Plugin (ZIP)" unticks "Export Files to:" and locks its folder box and button.
+    ''' </summary>
+    Private Sub CreatePluginCheckBox_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreatePluginCheckBox.Click
+        If CreatePluginCheckBox.Checked = True Then
+            ExportFilesCheckBox.Checked = False
+            ExportPathBox.Enabled = False
+            OtherFolderButton.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Puts the folder picked in FolderBrowserDialog1 into ExportPathBox. A cancelled dialog leaves
+    ''' the box as it was.
+    ''' </summary>
+    Private Sub OtherFolderButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OtherFolderButton.Click
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            ExportPathBox.Text = FolderBrowserDialog1.SelectedPath
+        End If
     End Sub
 
 End Class

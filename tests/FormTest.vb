@@ -110,18 +110,27 @@ Public MustInherit Class FormTest
     Protected Shared Function Type(value As String) As Action(Of Form)
         Return Sub(dialog)
                    Dim box = dialog.Controls.Cast(Of Control).First(Function(c) TypeOf c Is TextBox OrElse (TypeOf c Is ComboBox AndAlso CType(c, ComboBox).DropDownStyle = ComboBoxStyle.DropDown))
-                   box.Text = value.Replace("/", Path.DirectorySeparatorChar)
+                   box.Text = value
                    Controls(dialog).OfType(Of Button).First(Function(b) b.Text = "OK" Or b.Text = "Open").PerformClick()
                End Sub
     End Function
 
-    ''' <summary>Selects the folder in the folder browser's tree, then OK.</summary>
+    ''' <summary>Opens the folder browser's tree down to the folder, selects it, then OK.</summary>
     Protected Shared Function Browse(folder As String) As Action(Of Form)
         Return Sub(dialog)
-                   Dim tree = Controls(dialog).OfType(Of TreeView).First()
-                   tree.GetType().GetProperty("SelectedPath", BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).SetValue(tree, folder)
+                   Dim tree = dialog.Controls.OfType(Of TreeView).First()
+                   Dim node = tree.Nodes(0)
+                   Do Until RealPath(node) = folder
+                       node.Expand()
+                       node = node.Nodes.Cast(Of TreeNode).First(Function(c) RealPath(c) = "MyComputer://" OrElse (folder & "/").StartsWith(RealPath(c).TrimEnd("/"c) & "/"))
+                   Loop
+                   tree.SelectedNode = node
                    Press("OK")(dialog)
                End Sub
+    End Function
+
+    Private Shared Function RealPath(node As TreeNode) As String
+        Return CStr(node.GetType().GetProperty("RealPath").GetValue(node))
     End Function
 
     Private Shared Function Controls(parent As Control) As IEnumerable(Of Control)

@@ -40,4 +40,38 @@ Public Class ListTests
         Click(Form.Button6, Press("Yes"))
         Assert.Equal({"units.txt", "/Data/Base/", "start.cfg", "/"}, Lines("HIDE.INI"))
     End Sub
+
+    <Fact>
+    Public Sub MapsAddPickedMapsWithOrWithoutUrlThatCanBeUpdatedAndSaves()
+        Tab(Form.TabPage4)
+        Click(Form.Button7, Type(GameFile("Maps/Beach.bgm")), Type("http://maps.example/beach"))
+        Click(Form.Button7, Type(GameFile("Maps/Hill.bgm")), Type(""))
+        Assert.Equal({"Beach|http://maps.example/beach", "Hill|<NoURL>"}, Rows(Form.MapsList))
+        ClickRow(Form.MapsList, 1)
+        Assert.Equal("<NoURL>", Form.MapsPathBox.Text)
+        Form.MapsPathBox.Text = "http://maps.example/hill"
+        Click(Form.Button1)
+        ClickRow(Form.MapsList, 0)
+        Form.MapsPathBox.Text = ""
+        Click(Form.Button1)
+        Assert.False(Form.MapsPathBox.Enabled)
+        Click(Form.Button8, Press("Yes"))
+        Assert.Equal({"Hill", "http://maps.example/hill", "Beach", "<NoURL>"}, Lines("MAPS.INI"))
+    End Sub
+
+    <Fact>
+    Public Sub ModsAddTypedNamesThatCanBeUpdatedAndSaves()
+        Tab(Form.TabPage5)
+        Click(Form.Button9, Type("Tigers"), Type("http://mods.example/tigers"))
+        Click(Form.Button9, Type("Panthers"), Type(""))
+        Click(Form.Button9, Press("Cancel"))
+        Assert.Equal({"Tigers|http://mods.example/tigers", "Panthers|<NoURL>"}, Rows(Form.ModsList))
+        ClickRow(Form.ModsList, 0)
+        Assert.Equal("Tigers", Form.ModsFileBox.Text)
+        Form.ModsPathBox.Text = ""
+        Click(Form.Button11)
+        Assert.False(Form.ModsPathBox.Enabled)
+        Click(Form.Button10, Press("Yes"))
+        Assert.Equal({"Panthers", "<NoURL>", "Tigers", "<NoURL>"}, Lines("MODS.INI"))
+    End Sub
 End Class
