@@ -74,4 +74,28 @@ Public Class ListTests
         Click(Form.Button10, Press("Yes"))
         Assert.Equal({"Panthers", "<NoURL>", "Tigers", "<NoURL>"}, Lines("MODS.INI"))
     End Sub
+
+    <Fact>
+    Public Sub SavingAnEmptyListAsksAndResetsTheFileToTheTemplate()
+        File.WriteAllText(Folder & "HIDE.INI", "start.cfg" & vbCrLf & "/" & vbCrLf)
+        Tab(Form.TabPage3)
+        Click(Form.Button6, Press("No"))
+        Assert.Equal({"start.cfg", "/"}, Lines("HIDE.INI"))
+        Click(Form.Button6, Press("Yes"))
+        Assert.Equal({"You are going to save an empty List.  Continue?"}, Messages)
+        Assert.Equal(File.ReadAllText(Builder & "mod.txt"), File.ReadAllText(Folder & "HIDE.INI"))
+    End Sub
+
+    <Fact>
+    Public Sub ListSavesAskBeforeOverwritingAndNeedTheProjectFile()
+        Tab(Form.TabPage5)
+        Click(Form.Button9, Type("Tigers"), Type(""))
+        File.WriteAllText(Folder & "MODS.INI", "Panthers" & vbCrLf & "<NoURL>" & vbCrLf)
+        Click(Form.Button10, Press("No"))
+        Assert.Equal({"Confirm overwrite?"}, Messages)
+        File.Delete(Builder & Project & ".ini")
+        Click(Form.Button10)
+        Assert.Equal({"This Project is corrupt.  Cannot update Project Folders!"}, Messages)
+        Assert.Equal({"Panthers", "<NoURL>"}, Lines("MODS.INI"))
+    End Sub
 End Class
