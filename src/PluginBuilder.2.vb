@@ -330,10 +330,10 @@ Partial Public Class PluginBuilder
             Dim i = sfilename.Length()
 
             Dim szLetter As String = ""
-            ' Walks backwards until the platform's separator (a backslash on Windows) is read. Mid$ is 1-based and i is decremented
+            ' Walks backwards until a backslash or the platform's separator is read. Mid$ is 1-based and i is decremented
             ' before the first read, so the last character is never tested. For "Data\Maps\a.txt"
             ' (length 15), i stops at 10, where the second backslash sits.
-            Do While Not szLetter = IO.Path.DirectorySeparatorChar
+            Do While Not (szLetter = "\" Or szLetter = IO.Path.DirectorySeparatorChar)
                 i = i - 1
                 szLetter = Mid$(sfilename, i, 1)
             Loop
@@ -434,7 +434,7 @@ Partial Public Class PluginBuilder
             Dim szLetter As String = ""
             ' Same backward scan for the last backslash as the install add. The bare name and
             ' folder part come out the same way.
-            Do While Not szLetter = IO.Path.DirectorySeparatorChar
+            Do While Not (szLetter = "\" Or szLetter = IO.Path.DirectorySeparatorChar)
                 i = i - 1
                 szLetter = Mid$(sfilename, i, 1)
             Loop
@@ -633,7 +633,7 @@ Partial Public Class PluginBuilder
             Dim szLetter As String = ""
             ' Same backward backslash scan as the other add handlers. In the example it yields
             ' "a.txt" as the entry.
-            Do While Not szLetter = IO.Path.DirectorySeparatorChar
+            Do While Not (szLetter = "\" Or szLetter = IO.Path.DirectorySeparatorChar)
                 i = i - 1
                 szLetter = Mid$(sfilename, i, 1)
             Loop

@@ -36,12 +36,12 @@ Partial Public Class PluginBuilder
             'Find File Length
             Dim orglength As String = OpenDir.Remove(0, 46)
             ' fllength starts at the length, and the loop steps back one character at a time (Mid
-            ' is 1-based) until it lands on the platform's separator (a backslash on Windows). For example, with "x\Beach.bgm" (11
+            ' is 1-based) until it lands on a backslash or the platform's separator. For example, with "x\Beach.bgm" (11
             ' characters) it stops at position 2.
             fllength = orglength.Length
             Dim newcar As String = ""
             'Find Begining of File Name This Time
-            While newcar <> Path.DirectorySeparatorChar
+            While newcar <> "\" And newcar <> Path.DirectorySeparatorChar
                 fllength -= 1
                 newcar = Mid(orglength, fllength, 1)
             End While

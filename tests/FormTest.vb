@@ -61,6 +61,7 @@ Public MustInherit Class FormTest
             Replies.Enqueue(reply)
         Next
         Messages.Clear()
+        Answered = Nothing
         Using watch As New Timer With {.Interval = 20}
             AddHandler watch.Tick, AddressOf Answer
             watch.Start()

@@ -44,7 +44,8 @@ Public Class ListTests
     <Fact>
     Public Sub MapsAddPickedMapsWithOrWithoutUrlThatCanBeUpdatedAndSaves()
         Tab(Form.TabPage4)
-        Click(Form.Button7, Type(GameFile("Maps/Beach.bgm")), Type("http://maps.example/beach"))
+        GameFile("Maps/Beach.bgm")
+        Click(Form.Button7, Type("Beach.bgm"), Type("http://maps.example/beach"))
         Click(Form.Button7, Type(GameFile("Maps/Hill.bgm")), Type(""))
         Assert.Equal({"Beach|http://maps.example/beach", "Hill|<NoURL>"}, Rows(Form.MapsList))
         ClickRow(Form.MapsList, 1)
