@@ -24,8 +24,7 @@ Public Class BuildTests
     <Fact>
     Public Sub BuildWritesModIniAndCopiesTheInstallFilesThenShowsIt()
         Environment.SetEnvironmentVariable("PATH", Stubs & ":" & Environment.GetEnvironmentVariable("PATH"))
-        Dim viewers = Function() Process.GetProcesses().Where(Function(p) p.ProcessName.EndsWith("xmessage")).ToList()
-        Dim before = viewers().Select(Function(p) p.Id).ToList()
+        Dim before = Viewers()
         Click(Form.ViewMODCheckBox)
         Click(Form.BuildButton, Press("Yes"), Press("OK"), Press("OK"))
         Assert.Equal({"Project Plugin Built!", "No Files Exported.  No destination given"}, Messages.Skip(1))
@@ -37,9 +36,9 @@ Public Class BuildTests
                       "[RequiredMods]", "Tigers=http://mods.example/tigers", ""}, Lines("Plugin/MOD.INI"))
         Assert.Equal("tiger tank", File.ReadAllText(Folder & "Plugin/units.txt"))
         Assert.Equal("Read me", File.ReadAllText(Folder & "Plugin/ReadMe.txt"))
-        Assert.True(Eventually(Function() viewers().Any(Function(p) Not before.Contains(p.Id))))
-        For Each viewer In viewers().Where(Function(p) Not before.Contains(p.Id))
-            viewer.Kill()
+        Assert.True(Eventually(Function() Viewers().Except(before).Any()))
+        For Each viewer In Viewers().Except(before)
+            Process.GetProcessById(viewer).Kill()
         Next
     End Sub
 
@@ -78,6 +77,18 @@ Public Class BuildTests
             Assert.Equal({"MOD.INI", "ReadMe.txt", "units.txt"}, archive.Entries.Select(Function(f) f.Name).OrderBy(Function(f) f, StringComparer.Ordinal))
         End Using
     End Sub
+
+    ''' <summary>Ids of the running xmessage processes, which the Notepad stand-in shows files with.</summary>
+    Private Shared Function Viewers() As List(Of Integer)
+        Dim ids As New List(Of Integer)
+        For Each running In Process.GetProcesses()
+            Try
+                If running.ProcessName.EndsWith("xmessage") Then ids.Add(running.Id)
+            Catch ended As InvalidOperationException
+            End Try
+        Next
+        Return ids
+    End Function
 
     Private Shared Function Eventually(condition As Func(Of Boolean)) As Boolean
         For i = 1 To 100
