@@ -330,9 +330,10 @@ Partial Public Class PluginBuilder
             Dim i = sfilename.Length()
 
             Dim szLetter As String = ""
-            ' Walks backwards until a backslash or the platform's separator is read. Mid$ is 1-based and i is decremented
+            ' Walks backwards until a backslash is read. Mid$ is 1-based and i is decremented
             ' before the first read, so the last character is never tested. For "Data\Maps\a.txt"
-            ' (length 15), i stops at 10, where the second backslash sits.
+            ' (length 15), i stops at 10, where the second backslash sits. The platform's separator
+            ' ends the scan too, since under Mono the dialog gives "/" in the folders it went through.
             Do While Not (szLetter = "\" Or szLetter = IO.Path.DirectorySeparatorChar)
                 i = i - 1
                 szLetter = Mid$(sfilename, i, 1)

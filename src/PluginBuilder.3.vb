@@ -36,8 +36,9 @@ Partial Public Class PluginBuilder
             'Find File Length
             Dim orglength As String = OpenDir.Remove(0, 46)
             ' fllength starts at the length, and the loop steps back one character at a time (Mid
-            ' is 1-based) until it lands on a backslash or the platform's separator. For example, with "x\Beach.bgm" (11
-            ' characters) it stops at position 2.
+            ' is 1-based) until it lands on a backslash. For example, with "x\Beach.bgm" (11
+            ' characters) it stops at position 2. The platform's separator ends it too, as in the
+            ' install add.
             fllength = orglength.Length
             Dim newcar As String = ""
             'Find Begining of File Name This Time
