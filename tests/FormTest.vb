@@ -139,9 +139,9 @@ Public MustInherit Class FormTest
     End Function
 
     ''' <summary>New, the name, Create: the project Tanks with its description and version.</summary>
-    Protected Sub CreateProject(Optional description As String = "Heavy armour", Optional version As String = "1.2")
-        Form.DescriptionBox.Text = description
-        Form.VersionBox.Text = version
+    Protected Sub CreateProject()
+        Form.DescriptionBox.Text = "Heavy armour"
+        Form.VersionBox.Text = "1.2"
         Click(Form.NewProjectButton)
         Form.ProjectBox.Text = Project
         Click(Form.CreateButton)
