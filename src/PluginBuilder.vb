@@ -396,8 +396,8 @@ Partial Public Class PluginBuilder
     ''' Opens a project from its pointer file. The file's text names the project folder, which
     ''' counts as valid only if Plugin\MOD.INI exists. The readme and banner are loaded if present,
     ''' and the first three lines of GENERAL.INI fill the name, description and version boxes. Each
-    ''' list view is then filled from its settings file before the tabs and build button are
-    ''' enabled.
+    ''' list view is then cleared and filled from its settings file before the tabs and build
+    ''' button are enabled.
     ''' </summary>
     Private Sub OpenProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenProjectButton.Click
 
@@ -469,6 +469,13 @@ Partial Public Class PluginBuilder
                 srGeneralInfo.Close()
                 fsGeneralInfo.Close()
 
+
+                ' The lists show the opened project's rows only, even when its settings file is empty.
+                InstallList.Items.Clear()
+                HideList.Items.Clear()
+                ExclusiveList.Items.Clear()
+                MapsList.Items.Clear()
+                ModsList.Items.Clear()
 
                 filename1 = path & generalinfo & "\INSTALL.INI"
 

@@ -10,7 +10,7 @@ Public Class GeneralTests
     End Sub
 
     <Fact>
-    Public Sub OpenFillsTheWindowFromTheProjectFiles()
+    Public Sub OpenFillsTheWindowWithTheOpenedProjectOnly()
         File.WriteAllText(Folder & "Plugin/ReadMe.txt", "Read me")
         Using banner As New Bitmap(4, 4)
             banner.Save(Folder & "Plugin/banner.bmp", Imaging.ImageFormat.Bmp)
@@ -22,6 +22,7 @@ Public Class GeneralTests
         File.WriteAllText(Folder & "MODS.INI", "Tigers" & vbCrLf & "http://mods.example/tigers" & vbCrLf)
         Form = Open()
         Click(Form.OpenProjectButton, Type(Builder & Project & ".ini"))
+        Click(Form.OpenProjectButton, Type(Builder & Project & ".ini"))
         Assert.Equal({Project, "Heavy armour", "1.2", "Read me"}, {Form.NameBox.Text, Form.DescriptionBox.Text, Form.VersionBox.Text, Form.ReadMeBox.Text})
         Assert.Equal(4, Form.PictureBox2.Image.Width)
         Assert.Equal({"units.txt"}, Rows(Form.ExclusiveList))
@@ -31,6 +32,17 @@ Public Class GeneralTests
         Assert.Equal({"Tigers|http://mods.example/tigers"}, Rows(Form.ModsList))
         Assert.True(Form.TabControl1.Enabled)
         Assert.True(Form.BuildButton.Enabled)
+        Tab(Form.TabPage2)
+        Click(Form.InstallSaveButton, Press("Yes"))
+        Assert.Equal({"units.txt", "/Data/Base/"}, Lines("INSTALL.INI"))
+
+        Click(Form.NewProjectButton)
+        Form.ProjectBox.Text = "Other"
+        Click(Form.CreateButton)
+        Click(Form.OpenProjectButton, Type(Builder & "Other.ini"))
+        For Each list In {Form.ExclusiveList, Form.InstallList, Form.HideList, Form.MapsList, Form.ModsList}
+            Assert.Empty(list.Items)
+        Next
     End Sub
 
     <Fact>
