@@ -278,8 +278,8 @@ Partial Public Class PluginBuilder
                         My.Computer.FileSystem.DeleteDirectory(filepath & ProjectBox.Text, FileIO.DeleteDirectoryOption.DeleteAllContents)
                     End If
 
-                    If My.Computer.FileSystem.DirectoryExists(filepath & NameBox.Text & "\Plugin") = False Then
-                        My.Computer.FileSystem.CreateDirectory(filepath & NameBox.Text & "\Plugin")
+                    If My.Computer.FileSystem.DirectoryExists(filepath & ProjectBox.Text & "\Plugin") = False Then
+                        My.Computer.FileSystem.CreateDirectory(filepath & ProjectBox.Text & "\Plugin")
                     End If
 
                     My.Computer.FileSystem.CreateDirectory(filepath & ProjectBox.Text)
@@ -371,9 +371,9 @@ Partial Public Class PluginBuilder
     End Sub
 
     ''' <summary>
-    ''' Leaves naming mode without creating anything. TabControl1 is not re-enabled here; it stays
-    ''' disabled until a project is created or opened. Label10 is shown only while NameBox is empty,
-    ''' that is, while no project is loaded.
+    ''' Leaves naming mode without creating anything. With a project loaded (NameBox not empty)
+    ''' the tabs are enabled again and Label10 hidden; with none, the tabs stay disabled until a
+    ''' project is created or opened, and Label10 is shown.
     ''' </summary>
     Private Sub CancelProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelProjectButton.Click
         ProjectBox.Visible = False
@@ -385,6 +385,7 @@ Partial Public Class PluginBuilder
         CancelProjectButton.Visible = False
 
         If NameBox.Text <> "" Then
+            TabControl1.Enabled = True
             Label10.Visible = False
         Else
             Label10.Visible = True

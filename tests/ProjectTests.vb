@@ -41,13 +41,28 @@ Public Class ProjectTests
         Click(Form.CreateButton)
         Assert.Equal(3, Directory.GetFileSystemEntries(Builder).Length)
         Assert.True(Form.ProjectBox.Visible)
-        Click(Form.CancelProjectButton)
-        Assert.False(Form.ProjectBox.Visible)
-        Assert.True(Form.NewProjectButton.Enabled)
 
+        Form = Open()
         Click(Form.NewProjectButton)
         Form.ProjectBox.Text = Project
         Click(Form.CreateButton, Press("Yes"))
         Assert.Equal("", File.ReadAllText(Folder & "MAPS.INI"))
+        Assert.True(File.Exists(Folder & "Plugin/MOD.INI"))
+        Assert.False(Directory.Exists(Builder & "Plugin"))
+    End Sub
+
+    <Fact>
+    Public Sub CancelLeavesTheTabsAsNewFoundThem()
+        Click(Form.NewProjectButton)
+        Click(Form.CancelProjectButton)
+        Assert.False(Form.TabControl1.Enabled)
+        Assert.True(Form.Label10.Visible)
+        CreateProject()
+        Click(Form.NewProjectButton)
+        Assert.False(Form.TabControl1.Enabled)
+        Click(Form.CancelProjectButton)
+        Assert.True(Form.TabControl1.Enabled)
+        Assert.False(Form.ProjectBox.Visible)
+        Assert.True(Form.NewProjectButton.Enabled)
     End Sub
 End Class
