@@ -305,8 +305,8 @@ Partial Public Class PluginBuilder
         If RememberPath.Text = "Default" Then
             OpenFileDialog1.InitialDirectory = pathName
         Else
-            ' After the first pick, the dialog starts from the last picked file's full name as
-            ' held in RememberPath.
+            ' After the first pick, the dialog starts from the last picked file's folder as held
+            ' in RememberPath.
             OpenFileDialog1.InitialDirectory = RememberPath.Text
         End If
 
@@ -316,14 +316,16 @@ Partial Public Class PluginBuilder
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
         fname = OpenFileDialog1.FileName
-        ' RememberPath now holds the last full file name returned by the dialog, which the next
-        ' add reads as its start location.
-        RememberPath.Text = fname
-        If Not fname = "" Then
+        ' RememberPath now holds the folder of the last file picked, which the next add reads as
+        ' its start location. A cancelled dialog leaves it as it was.
+        If Not fname = "" Then RememberPath.Text = IO.Path.GetDirectoryName(fname)
+        If Not fname = "" And Not LiesIn(fname, pathName & "\") Then
+            MsgBox("Only files in " & pathName & " can be added.")
+        ElseIf Not fname = "" Then
             Dim sfilename As String
 
-            ' Drops the first 46 characters of the full path. The parsing below works only on the
-            ' remainder.
+            ' Drops the first 46 characters of the full path, the game folder the file lies in.
+            ' The parsing below works only on the remainder.
             sfilename = fname.Remove(0, 46)
 
             ' The scan for the last backslash starts from the remainder's length.
@@ -385,6 +387,16 @@ Partial Public Class PluginBuilder
     End Sub
 
     ''' <summary>
+    ''' True when the picked file lies in the folder (given with its closing backslash) or below
+    ''' it, as the add handlers' cut of the game folder's 46 characters needs. Under Mono the
+    ''' dialog may give "/" where the folder has "\".
+    ''' </summary>
+    Private Function LiesIn(ByVal fname As String, ByVal folder As String) As Boolean
+        Dim separator As Char = IO.Path.DirectorySeparatorChar
+        Return fname.Replace(separator, "\"c).StartsWith(folder.Replace(separator, "\"c), StringComparison.OrdinalIgnoreCase)
+    End Function
+
+    ''' <summary>
     ''' Handles InstallList.MouseClick. It copies the focused row's two columns into the edit boxes,
     ''' then enables the update button and the path box so that row can be edited.
     ''' </summary>
@@ -425,8 +437,10 @@ Partial Public Class PluginBuilder
         ' ShowDialog's result is not read. Cancel is detected only through the cleared FileName.
         OpenFileDialog1.ShowDialog()
         fname = OpenFileDialog1.FileName
-        RememberHidePath.Text = fname
-        If Not fname = "" Then
+        If Not fname = "" Then RememberHidePath.Text = IO.Path.GetDirectoryName(fname)
+        If Not fname = "" And Not LiesIn(fname, pathName & "\") Then
+            MsgBox("Only files in " & pathName & " can be added.")
+        ElseIf Not fname = "" Then
             Dim sfilename As String
 
             sfilename = fname.Remove(0, 46)
@@ -605,7 +619,7 @@ Partial Public Class PluginBuilder
 
     ''' <summary>
     ''' Handles ExclusiveAddButton. It appends only the bare file name of the picked file to
-    ''' ExclusiveList and keeps the last pick in RememberExclPath.
+    ''' ExclusiveList and keeps the last pick's folder in RememberExclPath.
     ''' </summary>
     Private Sub ExclusiveAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExclusiveAddButton.Click
         Dim MainPath1 As String = CurDir()
@@ -613,7 +627,7 @@ Partial Public Class PluginBuilder
         Dim pathName As String = MainPath1 + "\Program Files\Close Combat\Close Combat III"
         Dim fname As String
         ' "Default" in RememberExclPath selects the game folder as the start location. Otherwise
-        ' the last pick is used.
+        ' the last pick's folder is used.
         If RememberExclPath.Text = "Default" Then
             OpenFileDialog1.InitialDirectory = pathName
         Else
@@ -624,8 +638,10 @@ Partial Public Class PluginBuilder
         OpenFileDialog1.FileName = ""
         OpenFileDialog1.ShowDialog()
         fname = OpenFileDialog1.FileName
-        RememberExclPath.Text = fname
-        If Not fname = "" Then
+        If Not fname = "" Then RememberExclPath.Text = IO.Path.GetDirectoryName(fname)
+        If Not fname = "" And Not LiesIn(fname, pathName & "\") Then
+            MsgBox("Only files in " & pathName & " can be added.")
+        ElseIf Not fname = "" Then
             Dim sfilename As String
 
             sfilename = fname.Remove(0, 46)

@@ -31,7 +31,10 @@ Partial Public Class PluginBuilder
         ' the next check treats as no selection.
         OpenFileDialog1.ShowDialog()
         OpenDir = OpenFileDialog1.FileName
-        If OpenDir <> "" Then
+        If OpenDir <> "" And Not LiesIn(OpenDir, navDir) Then
+            ' Maps are taken from the game's Maps folder, on which the cut below relies.
+            MsgBox("Only maps in " & navDir & " can be added.")
+        ElseIf OpenDir <> "" Then
             Dim fllength As Integer
             'Find File Length
             Dim orglength As String = OpenDir.Remove(0, 46)

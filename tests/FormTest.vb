@@ -154,6 +154,12 @@ Public MustInherit Class FormTest
         Return Game & name
     End Function
 
+    ''' <summary>Makes a file under the drive but outside the game folder and returns its path.</summary>
+    Protected Shared Function Outside(name As String) As String
+        File.WriteAllText(Drive & "/" & name, "data")
+        Return Drive & "/" & name
+    End Function
+
     Protected Shared Function Lines(file As String) As String()
         Return IO.File.ReadAllLines(Folder & file)
     End Function
