@@ -177,16 +177,16 @@ Partial Public Class PluginBuilder
 
     ''' <summary>
     ''' Replaces the focused InstallList row with one built from InstallFileBox and InstallPathBox.
-    ''' An empty file box makes the click do nothing.
+    ''' An empty file box, or no focused row (as after an open refills the list), makes the click do nothing.
     ''' </summary>
     Private Sub InstallFileUpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallFileUpdateButton.Click
-        If InstallFileBox.Text <> "" Then
+        If InstallFileBox.Text <> "" And InstallList.FocusedItem IsNot Nothing Then
             Dim textline As String = ""
             'Add to List
             Dim lvwtext As ListViewItem = New ListViewItem(InstallFileBox.Text)
             Dim lv As ListView = InstallList
-            ' A focused row must exist here. The old row is removed and the new one is added at
-            ' the end, so an edited row moves to the bottom of the list.
+            ' The old row is removed and the new one is added at the end, so an edited row moves
+            ' to the bottom of the list.
             lv.FocusedItem.Remove()
             If InstallPathBox.Text <> "" Then
                 lvwtext.SubItems.Add(InstallPathBox.Text)
@@ -196,9 +196,10 @@ Partial Public Class PluginBuilder
             End If
             'Add a ListView Item
             lv.Items.AddRange(New ListViewItem() {lvwtext})
-            ' The path box is disabled after each update, so it has to be enabled again before the
-            ' next edit.
+            ' The path box and this button are disabled after each update, so a row has to be
+            ' clicked again before the next edit; else the row that took the focus is replaced.
             InstallPathBox.Enabled = False
+            InstallFileUpdateButton.Enabled = False
         End If
     End Sub
 
@@ -207,7 +208,7 @@ Partial Public Class PluginBuilder
     ''' InstallFileUpdateButton does for InstallList. An empty URL box stores the "<NoURL>" marker.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        If MapsFileBox.Text <> "" Then
+        If MapsFileBox.Text <> "" And MapsList.FocusedItem IsNot Nothing Then
             Dim lvwtext As ListViewItem = New ListViewItem(MapsFileBox.Text)
             Dim lv As ListView = MapsList
             lv.FocusedItem.Remove()
@@ -219,6 +220,7 @@ Partial Public Class PluginBuilder
             'Add a ListView Item
             lv.Items.AddRange(New ListViewItem() {lvwtext})
             MapsPathBox.Enabled = False
+            Button1.Enabled = False
         End If
     End Sub
 
@@ -347,7 +349,7 @@ Partial Public Class PluginBuilder
     ''' does for MapsList.
     ''' </summary>
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        If ModsFileBox.Text <> "" Then
+        If ModsFileBox.Text <> "" And ModsList.FocusedItem IsNot Nothing Then
             Dim lvwtext As ListViewItem = New ListViewItem(ModsFileBox.Text)
             Dim lv As ListView = ModsList
             lv.FocusedItem.Remove()
@@ -359,6 +361,7 @@ Partial Public Class PluginBuilder
             'Add a ListView Item
             lv.Items.AddRange(New ListViewItem() {lvwtext})
             ModsPathBox.Enabled = False
+            Button11.Enabled = False
         End If
     End Sub
 

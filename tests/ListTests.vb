@@ -34,6 +34,7 @@ Public Class ListTests
         Form.InstallPathBox.Text = "/Data/Other/"
         Click(Form.InstallFileUpdateButton)
         Assert.False(Form.InstallPathBox.Enabled)
+        Click(Form.InstallFileUpdateButton)
         Click(Form.InstallSaveButton, Press("Yes"))
         Assert.Equal({"Beach.bgm", "/Data/Maps/", "units.txt", "/Data/Other/"}, Lines("INSTALL.INI"))
     End Sub
@@ -65,6 +66,7 @@ Public Class ListTests
         ClickRow(Form.MapsList, 0)
         Form.MapsPathBox.Text = ""
         Click(Form.Button1)
+        Click(Form.Button1)
         Assert.False(Form.MapsPathBox.Enabled)
         Click(Form.Button8, Press("Yes"))
         Assert.Equal({"Hill", "http://maps.example/hill", "Beach", "<NoURL>"}, Lines("MAPS.INI"))
@@ -80,6 +82,7 @@ Public Class ListTests
         ClickRow(Form.ModsList, 0)
         Assert.Equal("Tigers", Form.ModsFileBox.Text)
         Form.ModsPathBox.Text = ""
+        Click(Form.Button11)
         Click(Form.Button11)
         Assert.False(Form.ModsPathBox.Enabled)
         Click(Form.Button10, Press("Yes"))
