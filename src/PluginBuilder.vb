@@ -267,7 +267,7 @@ Partial Public Class PluginBuilder
             If My.Computer.FileSystem.FileExists(filepath & ProjectBox.Text & ".ini") = True Then
                 msg = "*Everything* will be overwritten (you could lose Module Data!) Do you want to do this?"
                 style = MsgBoxStyle.YesNo
-                title = "Project [" & NameBox.Text & "] Exists!"
+                title = "Project [" & ProjectBox.Text & "] Exists!"
                 replace = MsgBox(msg, style, title)
 
                 If replace = MsgBoxResult.Yes Then
