@@ -177,7 +177,8 @@ Partial Public Class PluginBuilder
 
     ''' <summary>
     ''' Replaces the focused InstallList row with one built from InstallFileBox and InstallPathBox.
-    ''' An empty file box, or no focused row (as after an open refills the list), makes the click do nothing.
+    ''' An empty file box, or no focused row (as after an open refills the list), makes the click
+    ''' do nothing.
     ''' </summary>
     Private Sub InstallFileUpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallFileUpdateButton.Click
         If InstallFileBox.Text <> "" And InstallList.FocusedItem IsNot Nothing Then
