@@ -1,4 +1,0 @@
-Partial Class PluginBuilder
-    Inherits System.Windows.Forms.Form
-
-End Class
