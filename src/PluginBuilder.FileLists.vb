@@ -7,7 +7,7 @@ Partial Public Class PluginBuilder
     ''' confirmation. Answering No, or having an empty list, skips only that file, and the later
     ''' blocks still run. One click can therefore raise up to six prompts or notices in a row.
     ''' </summary>
-    Private Sub SButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveProjectButton.Click
+    Private Sub SaveProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveProjectButton.Click
 
         ' CurDir gives the full current folder. Only its drive part is used for the game paths
         ' below.
@@ -295,7 +295,7 @@ Partial Public Class PluginBuilder
     ''' and its name alone is also appended to ExclusiveList. Every install entry thus becomes an
     ''' exclusive entry too, but removing it from one list does not touch the other.
     ''' </summary>
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallAddButton.Click
+    Private Sub InstallAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallAddButton.Click
         Dim MainPath1 As String = CurDir()
         MainPath1 = Mid(MainPath1, 1, 2)
         ' This game folder on the current drive is the dialog's start folder only while

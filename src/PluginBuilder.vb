@@ -225,7 +225,7 @@ Partial Public Class PluginBuilder
     ''' hidden until CreateButton or CancelProjectButton restores them. CreateButton itself appears
     ''' only once ProjectBox_TextChanged fires.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewProjectButton.Click
+    Private Sub NewProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewProjectButton.Click
         TabControl1.Enabled = False
         ProjectBox.Visible = True
         ProjectLabel.Visible = True
@@ -243,7 +243,7 @@ Partial Public Class PluginBuilder
     ''' they are. Either way NameBox takes the new name and the form leaves naming mode. An empty
     ''' name does nothing and leaves the form in naming mode.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateButton.Click
+    Private Sub CreateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CreateButton.Click
         Dim filepath1 As String
         Dim filepath As String
         Dim CurrentDrive As String
@@ -362,7 +362,7 @@ Partial Public Class PluginBuilder
 
     ''' <summary>
     ''' Any edit, even one that empties the box, shows and enables CreateButton; the empty case is
-    ''' filtered out inside Button4_Click.
+    ''' filtered out inside CreateButton_Click.
     ''' </summary>
     Private Sub ProjectBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProjectBox.TextChanged
         CreateButton.Visible = True
@@ -424,9 +424,9 @@ Partial Public Class PluginBuilder
         filename = OpenFileDialog1.FileName
 
         If filename <> "" Then
-            ' The whole text is used as the folder name, matching the pointer file Button4_Click
-            ' writes without a newline. Example: Tanks.ini holding Tanks points at
-            ' ModSwapBuilder\Tanks.
+            ' The whole text is used as the folder name, matching the pointer file
+            ' CreateButton_Click writes without a newline. Example: Tanks.ini holding Tanks points
+            ' at ModSwapBuilder\Tanks.
             generalinfo = My.Computer.FileSystem.ReadAllText(filename)
 
             If My.Computer.FileSystem.FileExists(filepath & generalinfo & "\Plugin\MOD.INI") = True Then
