@@ -14,7 +14,7 @@ Partial Public Class PluginBuilder
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         'Create Maps file
         Dim DriveLetter As String = CurDir()
-        Dim OpenDir, SavedDir, navDir As String
+        Dim MapFile, SavedDir, navDir As String
         ' The working directory is restored from this at the end, because the file dialog can
         ' change it.
         SavedDir = CurDir() 'Save initial directory for return
@@ -30,32 +30,31 @@ Partial Public Class PluginBuilder
         ' The result of ShowDialog is not used. A cancelled dialog leaves FileName empty, which
         ' the next check treats as no selection.
         OpenFileDialog1.ShowDialog()
-        OpenDir = OpenFileDialog1.FileName
-        If OpenDir <> "" And Not LiesIn(OpenDir, navDir) Then
+        MapFile = OpenFileDialog1.FileName
+        If MapFile <> "" And Not LiesIn(MapFile, navDir) Then
             ' Maps are taken from the game's Maps folder, on which the cut below relies.
             MsgBox("Only maps in " & navDir & " can be added.")
-        ElseIf OpenDir <> "" Then
+        ElseIf MapFile <> "" Then
             Dim fllength As Integer
             'Find File Length
-            Dim orglength As String = OpenDir.Remove(0, 46)
+            Dim orgpath As String = MapFile.Remove(0, 46)
             ' fllength starts at the length, and the loop steps back one character at a time (Mid
             ' is 1-based) until it lands on a backslash. For example, with "x\Beach.bgm" (11
             ' characters) it stops at position 2. The platform's separator ends it too, as in the
             ' install add.
-            fllength = orglength.Length
-            Dim newcar As String = ""
+            fllength = orgpath.Length
+            Dim newchar As String = ""
             'Find Begining of File Name This Time
-            While newcar <> "\" And newcar <> Path.DirectorySeparatorChar
+            While newchar <> "\" And newchar <> Path.DirectorySeparatorChar
                 fllength -= 1
-                newcar = Mid(orglength, fllength, 1)
+                newchar = Mid(orgpath, fllength, 1)
             End While
             ' Takes the text after that backslash minus its last four characters, the ".bgm"
-            ' extension the filter requires. With the example above, Mid(orglength, 3, 11 - 2 - 4)
+            ' extension the filter requires. With the example above, Mid(orgpath, 3, 11 - 2 - 4)
             ' gives "Beach".
-            Dim nm As String = Mid(orglength, fllength + 1, orglength.Length - fllength - 4)
-            Dim FileName, URLText, Caption, URLQuestion As String
-            FileName = nm
-            URLQuestion = "Add a URL for " & FileName & " Now?"
+            Dim nm As String = Mid(orgpath, fllength + 1, orgpath.Length - fllength - 4)
+            Dim URLText, Caption, URLQuestion As String
+            URLQuestion = "Add a URL for " & nm & " Now?"
             Caption = "Project " & NameBox.Text
             ' InputBox returns an empty string both on cancel and on blank entry, so either case
             ' stores the "<NoURL>" marker.
@@ -96,8 +95,8 @@ Partial Public Class PluginBuilder
         DriveLetter = Mid(DriveLetter, 1, 2)
         ' Builder directory on the same drive as the working directory. Project settings files sit
         ' directly in it, and each project has a subfolder of the same name.
-        Dim GameDrive As String = DriveLetter & "\Program Files\Close Combat"
-        Dim filepath As String = GameDrive & "\ModSwapBuilder\"
+        Dim CloseCombatPath As String = DriveLetter & "\Program Files\Close Combat"
+        Dim filepath As String = CloseCombatPath & "\ModSwapBuilder\"
         'Write in maps to maps file
         If (MapsList.Items.Count <> 0) Then 'count is not equal to 0
             ' The project settings file must exist. Otherwise the save is refused with a message
@@ -182,7 +181,6 @@ Partial Public Class PluginBuilder
     ''' </summary>
     Private Sub InstallFileUpdateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallFileUpdateButton.Click
         If InstallFileBox.Text <> "" And InstallList.FocusedItem IsNot Nothing Then
-            Dim textline As String = ""
             'Add to List
             Dim lvwtext As ListViewItem = New ListViewItem(InstallFileBox.Text)
             Dim lv As ListView = InstallList
@@ -232,10 +230,7 @@ Partial Public Class PluginBuilder
     ''' skips the URL prompt.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        'This handles Exclusive Mod Files!
-        Dim DriveLetter As String = CurDir()
-        DriveLetter = Mid(DriveLetter, 1, 2)
-        Dim navDir As String = DriveLetter & "\Program Files\Close Combat\Close Combat III\Maps\"
+        'This handles Required Mods!
 
         'Get File's Name from user input
         Dim FileName, Caption, Question As String
@@ -278,8 +273,8 @@ Partial Public Class PluginBuilder
         'Open all the files and create a text file for each
         Dim DriveLetter As String = CurDir()
         DriveLetter = Mid(DriveLetter, 1, 2)
-        Dim GameDrive As String = DriveLetter & "\Program Files\Close Combat"
-        Dim filepath As String = GameDrive & "\ModSwapBuilder\"
+        Dim CloseCombatPath As String = DriveLetter & "\Program Files\Close Combat"
+        Dim filepath As String = CloseCombatPath & "\ModSwapBuilder\"
 
         'Write in mods to mods file
         If (ModsList.Items.Count <> 0) Then 'count is not equal to 0
@@ -375,13 +370,13 @@ Partial Public Class PluginBuilder
     ''' </summary>
     Private Sub BuildProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildProjectButton.Click, BuildButton.Click
 
-        Dim CPT_Replace_File, CPT_Search_Dir As String
+        Dim NotepadCommand, ModIniPath As String
         'Create Mod.ini File in Plugin Folder
         'Copy all Files where Needed
         Dim DriveLetter As String = CurDir()
         DriveLetter = Mid(DriveLetter, 1, 2)
-        Dim GameDrive As String = DriveLetter & "\Program Files\Close Combat"
-        Dim filepath As String = GameDrive & "\ModSwapBuilder\"
+        Dim CloseCombatPath As String = DriveLetter & "\Program Files\Close Combat"
+        Dim filepath As String = CloseCombatPath & "\ModSwapBuilder\"
         ' Game install folder on the current drive. Install entries name a subfolder of it, and
         ' files are copied from there.
         Dim gfilepath As String = DriveLetter & "\Program Files\Close Combat\Close Combat III\"
@@ -436,8 +431,7 @@ Partial Public Class PluginBuilder
                         'Restore banner.bmp
                         My.Computer.FileSystem.MoveFile(filepath & NameBox.Text & "\banner.$$$", filepath & NameBox.Text & "\Plugin\banner.bmp")
                     End If
-                    Dim filepath1 As String = DriveLetter & "\Program Files\Close Combat\ModSwapBuilder\"
-                    Dim fpath As String = (filepath1 & NameBox.Text & "\GENERAL.INI")
+                    Dim fpath As String = filepath & NameBox.Text & "\GENERAL.INI"
                     Dim fs As System.IO.FileStream
                     Dim filep As System.IO.StreamReader
                     ' GENERAL.INI is read as three lines in a fixed order: name, description, then
@@ -460,7 +454,7 @@ Partial Public Class PluginBuilder
                     My.Computer.FileSystem.WriteAllText(filepath & "\" & NameBox.Text & "\Plugin\MOD.INI", vbCrLf, True)
                     filep.Close()
                     fs.Close()
-                    Dim filepath2 As String = filepath1 & NameBox.Text & "\EXCLUSIVE.INI"
+                    Dim filepath2 As String = filepath & NameBox.Text & "\EXCLUSIVE.INI"
                     'GET ALL EXCLUSIVE MODS
                     Dim fs1 As System.IO.FileStream
                     Dim filep1 As System.IO.StreamReader
@@ -481,7 +475,7 @@ Partial Public Class PluginBuilder
                     filep1.Close()
                     fs1.Close()
 
-                    Dim filepath3 As String = filepath1 & NameBox.Text & "\INSTALL.INI"
+                    Dim filepath3 As String = filepath & NameBox.Text & "\INSTALL.INI"
                     'GET ALL INSTALL MODS
                     Dim fs2 As System.IO.FileStream
                     Dim filep2 As System.IO.StreamReader
@@ -510,7 +504,7 @@ Partial Public Class PluginBuilder
                     My.Computer.FileSystem.WriteAllText(filepath & "\" & NameBox.Text & "\Plugin\MOD.INI", vbCrLf, True)
                     filep2.Close()
                     fs2.Close()
-                    Dim filepath4 As String = filepath1 & NameBox.Text & "\HIDE.INI"
+                    Dim filepath4 As String = filepath & NameBox.Text & "\HIDE.INI"
                     'GET ALL HIDE MODS
                     Dim fs3 As System.IO.FileStream
                     Dim filep3 As System.IO.StreamReader
@@ -531,7 +525,7 @@ Partial Public Class PluginBuilder
                     filep3.Close()
                     fs3.Close()
 
-                    Dim filepath5 As String = filepath1 & NameBox.Text & "\MAPS.INI"
+                    Dim filepath5 As String = filepath & NameBox.Text & "\MAPS.INI"
                     'Get Required Maps
                     Dim fs4 As System.IO.FileStream
                     Dim filep4 As System.IO.StreamReader
@@ -555,7 +549,7 @@ Partial Public Class PluginBuilder
                     filep4.Close()
                     fs4.Close()
 
-                    Dim filepath6 As String = filepath1 & NameBox.Text & "\MODS.INI"
+                    Dim filepath6 As String = filepath & NameBox.Text & "\MODS.INI"
                     'Get Required Mods
                     Dim fs5 As System.IO.FileStream
                     Dim filep5 As System.IO.StreamReader
@@ -602,8 +596,8 @@ Partial Public Class PluginBuilder
                 ElseIf ExportFilesCheckBox.Checked = True And ExportPathBox.Text <> "" Then
                     ' The export branch runs only when archiving is off and a destination is
                     ' given. GetFiles lists only the top level of Plugin.
-                    Dim filesystem As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(filepath & NameBox.Text & "\Plugin")
-                    Dim ntotal As Integer = filesystem.Count
+                    Dim pluginFiles As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(filepath & NameBox.Text & "\Plugin")
+                    Dim ntotal As Integer = pluginFiles.Count
                     Dim myfile As String
                     Dim sourcefile As String
                     'Debugging
@@ -611,7 +605,7 @@ Partial Public Class PluginBuilder
                     ' intCount runs from 1 to ntotal and is shifted down by one for the zero-based
                     ' collection. An empty Plugin folder copies nothing.
                     For intCount As Integer = 1 To ntotal
-                        myfile = filesystem.Item(intCount - 1)
+                        myfile = pluginFiles.Item(intCount - 1)
                         sourcefile = Path.GetFileName(myfile)
                         ' Existing files at the destination are deleted first because CopyFile
                         ' does not overwrite.
@@ -625,12 +619,12 @@ Partial Public Class PluginBuilder
                 ' Opens MOD.INI in a text editor. This runs after the export or the no-export
                 ' message, but never after archiving.
                 If ViewMODCheckBox.Checked = True Then
-                    CPT_Search_Dir = filepath & NameBox.Text & "\Plugin\MOD.INI"
+                    ModIniPath = filepath & NameBox.Text & "\Plugin\MOD.INI"
                     'Name of Program to Run
-                    CPT_Replace_File = "Notepad " & CPT_Search_Dir
+                    NotepadCommand = "Notepad " & ModIniPath
 
                     ' Passing Wait as False lets the form keep running while the editor is open.
-                    Shell(CPT_Replace_File, AppWinStyle.NormalFocus, False)
+                    Shell(NotepadCommand, AppWinStyle.NormalFocus, False)
                 End If
             Else
                 MsgBox("This Project is corrupt.  Cannot update Project Folders!")

@@ -8,15 +8,15 @@ Partial Public Class PluginBuilder
     ''' </summary>
     Private Sub PluginBuilder_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim modslist As String
+        Dim filepath1 As String
         Dim filepath As String
         Dim CurrentDrive As String
 
         CurrentDrive = CurDir()
         CurrentDrive = Mid(CurrentDrive, 1, 2)
 
-        modslist = CurrentDrive & "\Program Files\Close Combat"
-        filepath = modslist & "\ModSwapBuilder\"
+        filepath1 = CurrentDrive & "\Program Files\Close Combat"
+        filepath = filepath1 & "\ModSwapBuilder\"
 
 
 
@@ -402,12 +402,11 @@ Partial Public Class PluginBuilder
     ''' </summary>
     Private Sub OpenProjectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenProjectButton.Click
 
-        Dim path As String
         Dim filepath As String
         Dim filename As String
         Dim path1 As String
         Dim filename1 As String
-        Dim generalinfo As String
+        Dim projectFolder As String
         Dim CurrentDrive1 As String
 
         CurrentDrive1 = CurDir()
@@ -427,20 +426,20 @@ Partial Public Class PluginBuilder
             ' The whole text is used as the folder name, matching the pointer file
             ' CreateButton_Click writes without a newline. Example: Tanks.ini holding Tanks points
             ' at ModSwapBuilder\Tanks.
-            generalinfo = My.Computer.FileSystem.ReadAllText(filename)
+            projectFolder = My.Computer.FileSystem.ReadAllText(filename)
 
-            If My.Computer.FileSystem.FileExists(filepath & generalinfo & "\Plugin\MOD.INI") = True Then
+            If My.Computer.FileSystem.FileExists(filepath & projectFolder & "\Plugin\MOD.INI") = True Then
 
-                If My.Computer.FileSystem.FileExists(filepath & generalinfo & "\Plugin\ReadMe.txt") = True Then
-                    Dim dtLine = My.Computer.FileSystem.ReadAllText(filepath & generalinfo & "\Plugin\ReadMe.txt")
-                    ReadMeBox.Text = dtLine
+                If My.Computer.FileSystem.FileExists(filepath & projectFolder & "\Plugin\ReadMe.txt") = True Then
+                    Dim readMeText = My.Computer.FileSystem.ReadAllText(filepath & projectFolder & "\Plugin\ReadMe.txt")
+                    ReadMeBox.Text = readMeText
 
                 Else
                     ReadMeBox.Clear()
                 End If
 
-                If My.Computer.FileSystem.FileExists(filepath & generalinfo & "\Plugin\banner.bmp") = True Then
-                    PictureBox2.ImageLocation = filepath & generalinfo & "\Plugin\banner.bmp"
+                If My.Computer.FileSystem.FileExists(filepath & projectFolder & "\Plugin\banner.bmp") = True Then
+                    PictureBox2.ImageLocation = filepath & projectFolder & "\Plugin\banner.bmp"
 
                 Else
                     ' An empty ImageLocation clears the banner left from a previously opened
@@ -449,11 +448,7 @@ Partial Public Class PluginBuilder
 
                 End If
 
-                ' Same builder folder as filepath, built again from the same drive.
-                path = CurrentDrive1 & "\Program Files\Close Combat\ModSwapBuilder\"
-
-
-                filename1 = path & generalinfo & "\GENERAL.INI"
+                filename1 = filepath & projectFolder & "\GENERAL.INI"
 
 
                 Dim fsGeneralInfo As New System.IO.FileStream(filename1, IO.FileMode.Open, IO.FileAccess.Read)
@@ -478,7 +473,7 @@ Partial Public Class PluginBuilder
                 MapsList.Items.Clear()
                 ModsList.Items.Clear()
 
-                filename1 = path & generalinfo & "\INSTALL.INI"
+                filename1 = filepath & projectFolder & "\INSTALL.INI"
 
                 ' A list file whose whole text is empty is skipped; any non-empty file is parsed.
                 If My.Computer.FileSystem.ReadAllText(filename1) <> "" Then
@@ -510,7 +505,7 @@ Partial Public Class PluginBuilder
                 End If
 
 
-                filename1 = path & generalinfo & "\HIDE.INI"
+                filename1 = filepath & projectFolder & "\HIDE.INI"
 
                 If My.Computer.FileSystem.ReadAllText(filename1) <> "" Then
 
@@ -536,7 +531,7 @@ Partial Public Class PluginBuilder
                 Else
                 End If
 
-                filename1 = path & generalinfo & "\EXCLUSIVE.INI"
+                filename1 = filepath & projectFolder & "\EXCLUSIVE.INI"
 
                 If My.Computer.FileSystem.ReadAllText(filename1) <> "" Then
 
@@ -561,7 +556,7 @@ Partial Public Class PluginBuilder
                 Else
                 End If
 
-                filename1 = path & generalinfo & "\MAPS.INI"
+                filename1 = filepath & projectFolder & "\MAPS.INI"
 
                 If My.Computer.FileSystem.ReadAllText(filename1) <> "" Then
 
@@ -587,7 +582,7 @@ Partial Public Class PluginBuilder
                 Else
                 End If
 
-                filename1 = path & generalinfo & "\MODS.INI"
+                filename1 = filepath & projectFolder & "\MODS.INI"
 
                 If My.Computer.FileSystem.ReadAllText(filename1) <> "" Then
 
