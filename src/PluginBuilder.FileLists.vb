@@ -324,9 +324,9 @@ Partial Public Class PluginBuilder
         ElseIf Not fname = "" Then
             Dim sfilename As String
 
-            ' Drops the first 46 characters of the full path, the game folder the file lies in.
+            ' Drops the game folder the file lies in from the start of the full path.
             ' The parsing below works only on the remainder.
-            sfilename = fname.Remove(0, 46)
+            sfilename = fname.Remove(0, pathName.Length)
 
             ' The scan for the last backslash starts from the remainder's length.
             Dim i = sfilename.Length()
@@ -344,14 +344,10 @@ Partial Public Class PluginBuilder
             ' Takes everything after that backslash. In the example, Mid$(s, 11, 5) gives "a.txt",
             ' the bare file name.
             Dim strDName As String = Mid$(sfilename, i + 1, sfilename.Length - i)
-            Dim strName As String
-            strName = strDName
 
             ' Keeps the folder part including its trailing backslash. In the example, 15 - 5 = 10
             ' characters give "Data\Maps\".
             sfilename = Mid$(sfilename, 1, sfilename.Length - strDName.Length)
-            Dim strPath As String
-            strPath = sfilename
 
 
             Dim targetLV As ListView = InstallList
@@ -372,7 +368,7 @@ Partial Public Class PluginBuilder
 
             ' writes a listitem to the exclusive list and names the item
             Dim itm1 As ListViewItem
-            itm1 = New ListViewItem(strName)
+            itm1 = New ListViewItem(strDName)
 
             ' Inserting at index Count places the new exclusive entry at the end of ExclusiveList.
             i = RLV.Items.Count
@@ -388,8 +384,8 @@ Partial Public Class PluginBuilder
 
     ''' <summary>
     ''' True when the picked file lies in the folder (given with its closing backslash) or below
-    ''' it, as the add handlers' cut of the game folder's 46 characters needs. Under Mono the
-    ''' dialog may give "/" where the folder has "\".
+    ''' it, as the add handlers' cut of the game folder needs. Under Mono the dialog may give "/"
+    ''' where the folder has "\".
     ''' </summary>
     Private Function LiesIn(ByVal fname As String, ByVal folder As String) As Boolean
         Dim separator As Char = IO.Path.DirectorySeparatorChar
@@ -443,7 +439,7 @@ Partial Public Class PluginBuilder
         ElseIf Not fname = "" Then
             Dim sfilename As String
 
-            sfilename = fname.Remove(0, 46)
+            sfilename = fname.Remove(0, pathName.Length)
 
             Dim i = sfilename.Length()
             Dim szLetter As String = ""
@@ -455,12 +451,8 @@ Partial Public Class PluginBuilder
             Loop
 
             Dim strDName As String = Mid$(sfilename, i + 1, sfilename.Length - i)
-            Dim strName As String
-            strName = strDName
 
             sfilename = Mid$(sfilename, 1, sfilename.Length - strDName.Length)
-            Dim strPath As String
-            strPath = sfilename
 
 
             Dim targetLV As ListView = HideList
@@ -644,7 +636,7 @@ Partial Public Class PluginBuilder
         ElseIf Not fname = "" Then
             Dim sfilename As String
 
-            sfilename = fname.Remove(0, 46)
+            sfilename = fname.Remove(0, pathName.Length)
 
             Dim i = sfilename.Length()
             Dim szLetter As String = ""
@@ -656,12 +648,8 @@ Partial Public Class PluginBuilder
             Loop
 
             Dim strDName As String = Mid$(sfilename, i + 1, sfilename.Length - i)
-            Dim strName As String
-            strName = strDName
 
             sfilename = Mid$(sfilename, 1, sfilename.Length - strDName.Length)
-            Dim strPath As String
-            strPath = sfilename
 
 
             Dim targetLV As ListView = ExclusiveList
@@ -670,7 +658,7 @@ Partial Public Class PluginBuilder
 
             ' writes a listitem to the exclusive list and names the item
             Dim itm1 As ListViewItem
-            itm1 = New ListViewItem(strName)
+            itm1 = New ListViewItem(strDName)
 
             ' Using the current Count as the index appends the entry at the end.
             i = targetLV.Items.Count
